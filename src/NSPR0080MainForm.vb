@@ -10,8 +10,8 @@ Friend Class NSPR0080MainForm
 	Private vbIsDisposed As Boolean
 	' 初期処理
 	Public Function init() As Boolean
-		' The z0form is built only once; later calls just re-run its init.
-		If lvcls_form Is Nothing Then
+		' The z0form is built anew until its setup succeeds and it holds the form; later calls just re-run its init.
+		If lvcls_form Is Nothing OrElse lvcls_form.thisObject Is Nothing Then
 			lvcls_form = New z0form
 			If NSPR0080Main.gvcls_thisApp.initFormMain(lvcls_form) = False Then
 				Exit Function

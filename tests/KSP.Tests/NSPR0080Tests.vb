@@ -26,6 +26,22 @@ Public Class NSPR0080Tests
 			Assert.Equal(9, lvfrm.cmb_cd_wpto.Items.Count)
 			Assert.False(lvfrm.txt_dts_yearfr.Visible Or lvfrm.txt_dts_yearto.Visible Or lvfrm.txt_cd_wpfr_hidden.Visible Or lvfrm.txt_cd_wpto_hidden.Visible)
 		End Using
+		' 初回の初期処理が銘柄マスタを読めずに失敗しても、次の初期処理で画面が整う
+		NSPR0080Main.gvcls_thisApp = New NSPR0080App
+		Using lvcon As New Npgsql.NpgsqlConnection(Configuration.ConfigurationManager.ConnectionStrings("KSP").ConnectionString), lvfrm As New NSPR0080MainForm
+			lvcon.Open()
+			Try
+				Call New Npgsql.NpgsqlCommand("ALTER TABLE m_wp RENAME TO m_wp_off", lvcon).ExecuteNonQuery()
+				Assert.False(lvfrm.init())
+			Finally
+				Call New Npgsql.NpgsqlCommand("ALTER TABLE m_wp_off RENAME TO m_wp", lvcon).ExecuteNonQuery()
+			End Try
+			Assert.True(lvfrm.init())
+			lvfrm.Show()
+			lvfrm.txt_cd_wpto.Text = "00102"
+			lvfrm.cmd_clear.PerformClick()
+			Assert.Equal({"00303", "米ぬか"}, {lvfrm.txt_cd_wpto.Text, lvfrm.cmb_cd_wpto.Text})
+		End Using
 	End Sub
 
 	<Fact>

@@ -27,7 +27,6 @@ Public Class NSPR0080Tests
 			Assert.False(lvfrm.txt_dts_yearfr.Visible Or lvfrm.txt_dts_yearto.Visible Or lvfrm.txt_cd_wpfr_hidden.Visible Or lvfrm.txt_cd_wpto_hidden.Visible)
 		End Using
 		' 初回の初期処理が銘柄マスタを読めずに失敗しても、次の初期処理で画面が整う
-		NSPR0080Main.gvcls_thisApp = New NSPR0080App
 		Using lvcon As New Npgsql.NpgsqlConnection(Configuration.ConfigurationManager.ConnectionStrings("KSP").ConnectionString), lvfrm As New NSPR0080MainForm
 			lvcon.Open()
 			Try
